@@ -25,6 +25,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(292, 266)
         Me.Name = "Form1"
         Me.Opacity = 0
+        Me.ShowInTaskbar = False
         Me.Text = "Form1"
 
     End Sub

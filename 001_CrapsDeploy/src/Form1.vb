@@ -48,16 +48,16 @@ Public Class Form1
             ' CreateDirectory does not fail if the folder already exists, so running the helper
             ' again is harmless.
             Directory.CreateDirectory(strCommonDocuments)
-            Directory.CreateDirectory(strCommonDocuments & "\Live_rolls")
-            Directory.CreateDirectory(strCommonDocuments & "\Other_rolls")
+            Directory.CreateDirectory(strCommonDocuments & "\Live_Rolls")
+            Directory.CreateDirectory(strCommonDocuments & "\Other_Rolls")
 
             ' copy files from here to Craps Analysis folder in Common Documents folder
             strSourceDir = GetRegValue("Software\galteRix Solutions, Inc.\Craps Analysis", "CRAPS_ROOT")
 
             ' The overwrite flag replaces any existing sample file instead of throwing.
-            File.Copy(strSourceDir & "\Rol Files\Live_rolls\Rolls.rol", strCommonDocuments & "\Live_rolls\Rolls.rol", True)
+            File.Copy(strSourceDir & "\Rol Files\Live_rolls\Rolls.rol", strCommonDocuments & "\Live_Rolls\Rolls.rol", True)
 
-            File.Copy(strSourceDir & "\Rol Files\Other_rolls\Rolls.rol", strCommonDocuments & "\Other_rolls\Rolls.rol", True)
+            File.Copy(strSourceDir & "\Rol Files\Other_rolls\Rolls.rol", strCommonDocuments & "\Other_Rolls\Rolls.rol", True)
 
         Catch ex As Exception
             strError = "Error 4: "

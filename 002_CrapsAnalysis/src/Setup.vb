@@ -109,6 +109,7 @@ Public Class Setup
             MsgBox("Max Number of Come bets must be a whole number!", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
         End Try
         ' Hide rather than Close, so the caller can still read the properties.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
