@@ -287,8 +287,8 @@ Public Class Form1
                         Betamt(16) = MinBet * unts - unts / 2
 
                     End If
-                    Betamt(13) = MinBet * unts
                     Betamt(14) = MinBet * unts
+                    Betamt(15) = MinBet * unts
                 End If
             Else
                 Betamt(13) = 0
