@@ -74,7 +74,8 @@ Friend Module Machine
                                        If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
                                            handled.Add(f)
                                            seen.Add(TextOf(f))
-                                           If answer IsNot Nothing Then answer(f) Else Continue_(f)
+                                           ' Answered after this tick, so that a dialog the answer opens is answered too.
+                                           f.BeginInvoke(If(answer, AddressOf Continue_), f)
                                            Exit For
                                        End If
                                    Next

@@ -26,18 +26,23 @@ Public Class SetupTests
 
     <Fact>
     Public Sub NonWholeNumbersGetTheirMessagesAndKeepTheOldValues()
-        Dim s As New Setup
-        s.Show()
-        s.TableMin = 5
-        s.MaxOdds = 2
-        s.MaxCome = 2
-        s.txtMinBet.Text = "five"
-        s.txtMaxOdds.Text = "3"
-        s.txtMaxCome.Text = "1.5.0"
-        Dim seen = Answering(Sub() s.btnOK.PerformClick())
-        Assert.Equal({"Must Enter a Whole Dollar Amount!", "Max Number of Come bets must be a whole number!"}, seen)
-        Assert.Equal({5, 3, 2}, {s.TableMin, s.MaxOdds, s.MaxCome})
-        s.Close()
+        Installed("1", Day(Date.Today))
+        Dim f = Menu()
+        Dim seen = Answering(Sub() f.Button1.PerformClick(),
+                             Sub(dialog)
+                                 If TypeOf dialog Is Setup Then
+                                     Dim s = DirectCast(dialog, Setup)
+                                     s.txtMinBet.Text = "five"
+                                     s.txtMaxOdds.Text = "3"
+                                     s.txtMaxCome.Text = "1.5.0"
+                                     s.btnOK.PerformClick()
+                                 Else
+                                     dialog.Close()
+                                 End If
+                             End Sub)
+        Assert.Equal({"Setup", "Must Enter a Whole Dollar Amount!", "Max Number of Come bets must be a whole number!"}, seen)
+        Assert.Equal({5, 3, 2}, {Field(f, "minimumBet"), Field(f, "maximumOdds"), Field(f, "maxComeBets")})
+        f.Close()
     End Sub
 
 End Class
