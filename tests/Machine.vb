@@ -33,9 +33,9 @@ Friend Module Machine
         it.Folder = Path.Combine(Root, Guid.NewGuid().ToString("N"))
         it.Docs = Path.Combine(it.Folder, "docs")
         it.Rolls = Path.Combine(it.Docs, "Craps Analysis")
-        For Each sub_ As String In {"Rol Files/Live_rolls", "Rol Files/Other_rolls", "Craps Analysis/Live_Rolls"}
-            Directory.CreateDirectory(Path.Combine(If(sub_.StartsWith("Rol"), it.Folder, it.Docs), sub_))
-        Next
+        Directory.CreateDirectory(Path.Combine(it.Folder, "Rol Files/Live_rolls"))
+        Directory.CreateDirectory(Path.Combine(it.Folder, "Rol Files/Other_rolls"))
+        Directory.CreateDirectory(Path.Combine(it.Rolls, "Live_Rolls"))
         File.WriteAllText(Path.Combine(it.Folder, "Rol Files/Live_rolls/Rolls.rol"), "1|A|R|R|R|R|3|4" & vbLf)
         File.WriteAllText(Path.Combine(it.Folder, "Rol Files/Other_rolls/Rolls.rol"), "1|A|R|R|R|R|5|6" & vbLf)
         File.WriteAllText(Path.Combine(it.Folder, "caSetup.xml"), "<CRAPS><FOLDER>" & it.Rolls & "</FOLDER><MINIBET>" & minBet &

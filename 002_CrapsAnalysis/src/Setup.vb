@@ -108,7 +108,8 @@ Public Class Setup
         Catch ex As Exception
             MsgBox("Max Number of Come bets must be a whole number!", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
         End Try
-        ' Hide rather than Close, so the caller can still read the properties.
+        ' Hide rather than Close, so the caller can still read the properties. The DialogResult
+        ' ends the dialog, which a bare Hide does not under Mono (the menu would stay disabled).
         Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
