@@ -22,7 +22,7 @@ Public Class DortaNorTests
 
     <Fact>
     Public Sub RegistryValuesGoUnderCompanyAndApp()
-        Installed("1", Nothing)
+        Installed("1", Nothing) ' the tests' own registry folder
         Dim reg As New RegistryFunctions("Tests Co", "Tests App")
         Registry.LocalMachine.CreateSubKey("Software\Tests Co\Tests App")
         reg.SetRegValue("Name", "value 1")
@@ -57,13 +57,13 @@ Public Class DortaNorTests
         config.AddElement("SETUP", "NAME")
         config.AddTextNode("NAME", "hello")
         config.SaveCFG()
-        Assert.Equal("<SETUP><DB><Server>srv</Server></DB><NAME>hello</NAME></SETUP>", XDocumentText(file))
+        Assert.Equal("<SETUP><DB><Server>srv</Server></DB><NAME>hello</NAME></SETUP>", SavedXml(file))
 
         Assert.Equal("<DB><Server>srv</Server></DB>", config.GetChild("DB").OuterXml)
         Assert.Equal("hello", config.GetElementVal("SETUP|NAME"))
     End Sub
 
-    Private Function XDocumentText(ByVal file As String) As String
+    Private Function SavedXml(ByVal file As String) As String
         Dim xml As New XmlDocument
         xml.Load(file)
         Return xml.DocumentElement.OuterXml
