@@ -12,7 +12,7 @@ dir=$(mkdir -p "$1" && cd "$1" && pwd)
 root="$top/002_CrapsAnalysis/src/bin/Debug/net48"
 docs="$dir/Common Documents"
 reg="$dir/registry/LocalMachine/software"
-export MONO_REGISTRY_PATH="$dir/registry" MONO_IOMAP=all
+export MONO_REGISTRY_PATH="$dir/registry" MONO_IOMAP=all FONTCONFIG_FILE="$top/stubs/fonts.conf"
 
 values() { # key folder, then name and value pairs
     local key="$reg/$1"; shift; mkdir -p "$key"

@@ -45,6 +45,7 @@ Friend Module Machine
         Dim trial As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\MSDV\CA")
         trial.SetValue("Option", optionValue)
         If start Is Nothing Then trial.DeleteValue("1A2B", False) Else trial.SetValue("1A2B", start)
+        trial.Close()
         Return it
     End Function
 
@@ -52,8 +53,11 @@ Friend Module Machine
         Return d.Month & "-" & d.Day & "-" & d.Year
     End Function
 
+    ''' <summary>The Option value as the next start reads it: from Mono's stored registry file.</summary>
     Public Function TrialOption() As String
-        Return CStr(Registry.LocalMachine.OpenSubKey("Software\Microsoft\MSDV\CA").GetValue("Option"))
+        Dim stored As New Xml.XmlDocument
+        stored.Load(Path.Combine(Root, "registry/LocalMachine/software/microsoft/msdv/ca/values.xml"))
+        Return stored.SelectSingleNode("/values/value[@name='Option']").InnerText
     End Function
 
     ''' <summary>A private field of one of the program's forms.</summary>

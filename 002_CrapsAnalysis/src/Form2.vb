@@ -158,6 +158,7 @@ Public Class TimeBomb
 
                 Dim regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\MSDV" & "\" & product, True)
                 regkey.SetValue("Option", strVal)
+                regkey.Close()
 
             Catch ex As Exception
                 Throw
