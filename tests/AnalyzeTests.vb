@@ -110,6 +110,30 @@ Public Class AnalyzeTests
     End Sub
 
     <Fact>
+    Public Sub ComeBetLostOnTwelveComesDownAndDontPassLosesToTheMadePoint()
+        Dim f = Table(12, 11, 10)
+        f.craps(2, 2)
+        Bets(f)(18) = 5
+        f.craps(6, 6)
+        Assert.Equal(0, Bets(f)(18))
+        f.craps(3, 1)
+        Assert.Equal(-5 - 10, Won(f))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MadePointsCountTheirPassHitInTheirOwnComeSlotAndTakeBackOnlyTheHitsAdded()
+        Dim f = Table(12, 10, 10)
+        For Each roll In {({4, 4}), ({5, 3}), ({2, 2}), ({3, 1})}
+            f.craps(roll(0), roll(1))
+        Next
+        ' The come-out 8 is an inside hit and the come-out 4 an outside one; the made points add none.
+        Assert.Equal({1, 1}, {Field(f, "InsideHit"), Field(f, "OutsideHit")})
+        Assert.Equal({1, 0, 0, 1, 0, 0, 0}, DirectCast(Field(f, "comehit"), Integer()))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PlaceAndHardwaysPayOnlyWithAPointOn()
         Dim f = Table(12, 14, 6, 15, 6, 4, 1)
         Dim totals As New List(Of Double)

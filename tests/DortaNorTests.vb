@@ -63,6 +63,33 @@ Public Class DortaNorTests
         Assert.Equal("hello", config.GetElementVal("SETUP|NAME"))
     End Sub
 
+    <Fact>
+    Public Sub NestedPathsAddUnderTheElementTheyName()
+        Dim file As String = TempFile()
+        Dim config As New clsConfig(file)
+        config.LoadCFG("SETUP")
+        config.AddElement("SETUP", "DB")
+        config.AddElement("SETUP", "WEB")
+        config.AddElement("SETUP|DB", "Port")
+        config.AddElement("SETUP|WEB", "Server", "srv")
+        Assert.Equal("", config.GetElementVal("SETUP|DB|Port"))
+        config.AddTextNode("SETUP|DB|Port", "80")
+        config.SaveCFG()
+        Assert.Equal("<SETUP><DB><Port>80</Port></DB><WEB><Server>srv</Server></WEB></SETUP>", SavedXml(file))
+    End Sub
+
+    <Fact>
+    Public Sub GetChildWorksUnderAnyRootAndAMissingOneLeavesTheDocument()
+        Dim file As String = TempFile()
+        Dim config As New clsConfig(file)
+        config.LoadCFG("CRAPS")
+        config.AddElement("CRAPS", "MINIBET", "5")
+        config.SaveCFG()
+        Assert.Equal("<MINIBET>5</MINIBET>", config.GetChild("MINIBET").OuterXml)
+        Assert.ThrowsAny(Of Exception)(Function() config.GetChild("DB"))
+        Assert.Equal("5", config.GetElementVal("CRAPS|MINIBET"))
+    End Sub
+
     Private Function SavedXml(ByVal file As String) As String
         Dim xml As New XmlDocument
         xml.Load(file)

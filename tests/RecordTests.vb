@@ -31,4 +31,17 @@ Public Class RecordTests
         analyze.Close()
     End Sub
 
+    <Fact>
+    Public Sub AddToAMissingFolderSaysSoAndCountsNothing()
+        Dim it = Installed("1", Day(Date.Today))
+        Dim record As New Form3(it.Rolls)
+        record.Show()
+        record.rbOther.Checked = True
+        record.txtDie1.Text = "2"
+        record.txtDie2.Text = "4"
+        Assert.Equal({"Error Accessing File!"}, Answering(Sub() record.btnAdd.PerformClick()))
+        Assert.Equal("0", record.Label3.Text)
+        record.Close()
+    End Sub
+
 End Class

@@ -36,6 +36,9 @@ Public Class SetupTests
                                      s.txtMaxOdds.Text = "3"
                                      s.txtMaxCome.Text = "1.5.0"
                                      s.btnOK.PerformClick()
+                                     s.txtMinBet.Text = "5"
+                                     s.btnOK.PerformClick()
+                                     s.btnCancel.PerformClick()
                                  Else
                                      dialog.Close()
                                  End If

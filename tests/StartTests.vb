@@ -15,6 +15,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub MissingSettingsFileIsMadeWithTheDefaults()
+        Dim it = Installed("1", Day(Date.Today))
+        File.Delete(Path.Combine(it.Folder, "caSetup.xml"))
+        Dim f = Menu()
+        Assert.True(f.Visible)
+        Assert.Equal({it.Docs & "\Craps Analysis", 5, 5, 12, 2}, {Field(f, "path"), Field(f, "minimumBet"), Field(f, "maximumOdds"), Field(f, "barredNum"), Field(f, "maxComeBets")})
+        Assert.Contains("<MINIBET>5</MINIBET><MAXODDS>5</MAXODDS><BARNUM>12</BARNUM><MAXCOME>2</MAXCOME>", File.ReadAllText(Path.Combine(it.Folder, "caSetup.xml")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TrialOverTenDaysEndsTheProgramAndStoresOptionZero()
         Installed("1", Day(Date.Today.AddDays(-11)))
         Dim f As New Form2

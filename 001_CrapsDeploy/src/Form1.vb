@@ -93,10 +93,11 @@ Public Class Form1
 
     Private Function GetRegValue(ByVal strKey As String, ByVal strValue As String) As String
         Try
-            Dim objRegKey As RegistryKey = Registry.LocalMachine.OpenSubKey(strKey, True)
+            Dim objRegKey As RegistryKey = Registry.LocalMachine.OpenSubKey(strKey, False)
 
             ' get the Path variable from the registry
-            Return CStr(objRegKey.GetValue(strValue))
+            GetRegValue = CStr(objRegKey.GetValue(strValue))
+            objRegKey.Close()
 
         Catch ex As Exception
             strError = "Error 2: "

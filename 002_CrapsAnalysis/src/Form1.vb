@@ -954,6 +954,7 @@ Public Class Form1
                     If BetAmount(18) > 0 Then
                         remBetPas += BetAmount(18)
                     End If
+                    BetAmount(18) = 0
             End Select
             Dim po As Integer
             Select Case DieTotal
@@ -975,17 +976,21 @@ Public Class Form1
             End If
             Dim jj As Integer
 
-            ' Point is 4 to 10 here, so Point - 4 falls in 0..6 and comehit has seven slots.
+            ' Point is 4 to 10 here, so po - 22 falls in 0..5, the comehit slots of 4, 5, 6, 8, 9
+            ' and 10.
             If Point = DieTotal Then
                 If BetAmount(10) > 0 Then
-                    comehit(Point - 4) = comehit(Point - 4) + 1 '' add single win to come hit if pass line bet
+                    comehit(po - 22) = comehit(po - 22) + 1 '' add single win to come hit if pass line bet
                 End If
                 Point = 0
-                ' The point roll already added a hit in the Select above; taking one back keeps
-                ' the point number itself out of the hit counts.
-                InsideHit = InsideHit - 1
-                OutsideHit = OutsideHit - 1
+                ' The point roll already added a hit in the Select above (inside for 5, 6, 8 and 9,
+                ' outside for 4, 5, 9 and 10); taking it back keeps the point number itself out of
+                ' the hit counts.
+                If DieTotal <> 4 And DieTotal <> 10 Then InsideHit = InsideHit - 1
+                If DieTotal <> 6 And DieTotal <> 8 Then OutsideHit = OutsideHit - 1
                 Total = Total + BetAmount(10) * Pay(10)
+                ' The Don't Pass bet loses when the point is made.
+                remBetPas = remBetPas + BetAmount(11)
                 ' po gives the true-odds multiplier for the point: 4 or 10 pay 2, 5 or 9 pay 1.5,
                 ' 6 or 8 pay 1.2.
                 Total = Total + BetAmount(21) * Pay(po)

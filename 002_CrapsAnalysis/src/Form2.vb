@@ -195,7 +195,7 @@ Public Class Form2
     ''' This is a default only; Form2_Load replaces it with the FOLDER entry from the config
     ''' file.
     ''' </summary>
-    Private path As String = GetRegValue("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Documents") & "\CrapsAnalysis"
+    Private path As String = GetRegValue("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Documents") & "\Craps Analysis"
     ''' <summary>
     ''' These defaults apply only until Form2_Load reads the config file.
     ''' </summary>
@@ -219,8 +219,10 @@ Public Class Form2
 
             Dim frm As New Form1(path, minimumBet, maximumOdds, barredNum, maxComeBets)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
 
@@ -228,8 +230,9 @@ Public Class Form2
         Try
             Dim frm As New Form3(path)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
 
@@ -254,6 +257,7 @@ Public Class Form2
             maximumOdds = frm.MaxOdds
             barredNum = frm.BarNum
             maxComeBets = frm.MaxCome
+            frm.Dispose()
 
             ' Reloading the CRAPS root before adding elements writes all five settings on
             ' every save.
@@ -266,7 +270,7 @@ Public Class Form2
             config.SaveCFG()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
 
@@ -334,11 +338,16 @@ Public Class Form2
         End If
 
         Try
-            ' An IOException is taken to mean the file is missing or unreadable, so a new file
-            ' with a CRAPS root is created and saved.
-            config.LoadCFG()
+            ' LoadCFG returns False when it cannot load the file; when the file is missing, a new
+            ' file with a CRAPS root and the default settings is created and saved.
+            If Not config.LoadCFG() AndAlso Not File.Exists(reg.GetRegValue("CRAPS_ROOT") & "\caSetup.xml") Then Throw New FileNotFoundException()
         Catch objError As IOException
             config.LoadCFG("CRAPS")
+            config.AddElement("CRAPS", "FOLDER", path)
+            config.AddElement("CRAPS", "MINIBET", minimumBet.ToString)
+            config.AddElement("CRAPS", "MAXODDS", maximumOdds.ToString)
+            config.AddElement("CRAPS", "BARNUM", barredNum.ToString)
+            config.AddElement("CRAPS", "MAXCOME", maxComeBets.ToString)
             config.SaveCFG()
         Catch ex As Exception
             Throw

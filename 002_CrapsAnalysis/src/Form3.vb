@@ -56,12 +56,17 @@ Public Class Form3
                 ' are flushed and a change between Live and Other takes effect on the next roll.
                 tf = New IO.StreamWriter(path & "\" & line & "_Rolls\Rolls.rol", True)
             Catch exc As Exception
+                Throw
             End Try
             tf.WriteLine(line3)
             txtDie1.Text = ""
             txtDie2.Text = ""
             txtDie1.Focus()
         Catch exc As Exception
+            ' The roll was not written, so it is not counted.
+            counter = counter - 1
+            Label3.Text = counter
+            MsgBox("Error Accessing File!")
         End Try
     End Sub
 

@@ -89,11 +89,13 @@ Public Class Setup
             mMinBet = CInt(txtMinBet.Text)
         Catch ex As Exception
             MsgBox("Must Enter a Whole Dollar Amount!", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
+            Exit Sub
         End Try
         Try
             mMaxOdds = CInt(txtMaxOdds.Text)
         Catch ex As Exception
             MsgBox("Max Odds must be a whole number!", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
+            Exit Sub
         End Try
 
         ' The property setter maps 12 to Bar 12 and any other value to Bar 2.
@@ -107,9 +109,11 @@ Public Class Setup
             mMaxCome = CInt(txtMaxCome.Text)
         Catch ex As Exception
             MsgBox("Max Number of Come bets must be a whole number!", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
+            Exit Sub
         End Try
-        ' Hide rather than Close, so the caller can still read the properties. The DialogResult
-        ' ends the dialog, which a bare Hide does not under Mono (the menu would stay disabled).
+        ' A value that is not a whole number keeps the dialog open above. Hide rather than Close,
+        ' so the caller can still read the properties. The DialogResult ends the dialog, which a
+        ' bare Hide does not under Mono (the menu would stay disabled).
         Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub

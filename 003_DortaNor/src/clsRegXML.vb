@@ -29,6 +29,7 @@ Public Class clsRegXML
                 ' which needs write access to that hive.
                 RegKey = Registry.LocalMachine.OpenSubKey("Software\" + strComp + "\" + strApp, True)
                 RegKey.SetValue(strRegString, strValue)
+                RegKey.Close()
             Catch ex As Exception
                 Throw
             End Try
@@ -36,8 +37,9 @@ Public Class clsRegXML
         Function GetRegValue(ByVal strRegValue As String) As String
             Try
                 Dim RegKey As RegistryKey
-                RegKey = Registry.LocalMachine.OpenSubKey("Software\" + strComp + "\" + strApp, True)
-                Return CStr(RegKey.GetValue(strRegValue))
+                RegKey = Registry.LocalMachine.OpenSubKey("Software\" + strComp + "\" + strApp, False)
+                GetRegValue = CStr(RegKey.GetValue(strRegValue))
+                RegKey.Close()
             Catch ex As Exception
                 Throw
             End Try
@@ -158,8 +160,11 @@ Public Class clsRegXML
             Try
                 ' With Nothing as the encoding, the writer emits UTF-8.
                 Dim writer As New System.Xml.XmlTextWriter(FileName, Nothing)
-                doc.Save(writer)
-                writer.Close()
+                Try
+                    doc.Save(writer)
+                Finally
+                    writer.Close()
+                End Try
             Catch
                 Throw
             End Try
@@ -173,7 +178,7 @@ Public Class clsRegXML
                 CurNode = GetNode(ElemNamePath)
 
                 If CurNode IsNot Nothing Then
-                    FirstChildName = CurNode.FirstChild.Name
+                    If CurNode.HasChildNodes Then FirstChildName = CurNode.FirstChild.Name
                     If FirstChildName = "#text" Then RetStr = CurNode.InnerText
                     Return RetStr
                 Else
@@ -198,6 +203,7 @@ Public Class clsRegXML
                     If (CurNode.HasChildNodes = False) OrElse (CurNode.FirstChild.Name = "#text") Then
                         ' Setting InnerText replaces any existing text of the node.
                         CurNode.InnerText = newVal
+                        SetElementVal = True
                     End If
                 End If
             Catch
@@ -212,12 +218,12 @@ Public Class clsRegXML
                 Dim docNode As XmlNode
                 CurNode = GetNode(ElemNamePath)
 
-                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath)
+                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath.Substring(ElemNamePath.LastIndexOf("|"c) + 1))
                 docNode = nodes.Item(0)
 
                 ' The add goes ahead only when the path does not resolve, or resolves to the first
-                ' element named by the path.
-                If CurNode Is Nothing OrElse CurNode.Name = docNode.Name Then
+                ' element named by the path's last segment.
+                If CurNode Is Nothing OrElse (docNode IsNot Nothing AndAlso CurNode.Name = docNode.Name) Then
 
                     CurNode = GetNode(ElemNamePath)
                     If Not (CurNode Is Nothing) And Not (AddStr = "") Then
@@ -228,6 +234,7 @@ Public Class clsRegXML
                         ' Appending a node that is already a child moves it to the end of its
                         ' parent's children.
                         CurNode.ParentNode.AppendChild(CurNode)
+                        AddTextNode = True
                     End If
                 End If
 
@@ -245,10 +252,10 @@ Public Class clsRegXML
                 ' being added twice.
                 CurNode = GetNode(ElemNamePath & "|" & ElemName)
 
-                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath)
+                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath.Substring(ElemNamePath.LastIndexOf("|"c) + 1))
                 docNode = nodes.Item(0)
 
-                If CurNode Is Nothing OrElse CurNode.Name = docNode.Name Then
+                If CurNode Is Nothing OrElse (docNode IsNot Nothing AndAlso CurNode.Name = docNode.Name) Then
 
 
                     CurNode = GetNode(ElemNamePath)
@@ -258,6 +265,7 @@ Public Class clsRegXML
                         NewElement = doc.CreateElement(ElemName)
                         CurNode.AppendChild(NewElement)
                         CurNode.ParentNode.AppendChild(CurNode)
+                        AddElement = True
                     End If
                 End If
 
@@ -276,9 +284,9 @@ Public Class clsRegXML
                 Dim docNode As XmlNode
                 CurNode = GetNode(ElemNamePath & "|" & ElemName)
 
-                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath)
+                Dim nodes As XmlNodeList = doc.GetElementsByTagName(ElemNamePath.Substring(ElemNamePath.LastIndexOf("|"c) + 1))
                 docNode = nodes.Item(0)
-                If CurNode Is Nothing OrElse CurNode.Name = docNode.Name Then
+                If CurNode Is Nothing OrElse (docNode IsNot Nothing AndAlso CurNode.Name = docNode.Name) Then
 
                     CurNode = GetNode(ElemNamePath)
                     If Not (CurNode Is Nothing) And Not (ElemName = "") Then
@@ -288,6 +296,7 @@ Public Class clsRegXML
                         NewElement.InnerText = NewVal
                         CurNode.AppendChild(NewElement)
                         CurNode.ParentNode.AppendChild(CurNode)
+                        AddElement = True
                     End If
                 End If
 
@@ -306,29 +315,34 @@ Public Class clsRegXML
                     ' Because the walk can stop early at a text-holding node, a path may delete a
                     ' shallower element than its last segment names.
                     CurNode.ParentNode.RemoveChild(CurNode)
+                    DeleteElement = True
                 End If
             Catch
                 Throw
             End Try
         End Function
         Public Function GetChild(ByVal Elem As String) As XmlDocument
+            ' The document as it is now, put back if the copy fails or the file cannot be reloaded.
+            Dim OldDoc As XmlDocument = CType(doc.Clone, System.Xml.XmlDocument)
             Try
                 Dim NewRoot As XmlNode
                 Dim RetDoc As New XmlDocument
 
                 NewRoot = GetNode(Elem)
-                ' Removing SETUP empties the document so NewRoot can become its only root element.
-                DeleteElement("SETUP")
+                ' Removing the root element empties the document so NewRoot can become its only root
+                ' element.
+                DeleteElement(doc.DocumentElement.Name)
 
                 doc.AppendChild(NewRoot)
                 RetDoc = CType(doc.Clone, System.Xml.XmlDocument)
 
                 ' Reloading from the file restores doc, which discards any edits that were not
-                ' saved.
-                Call LoadCFG()
+                ' saved; where the file cannot be loaded, the document from before is put back.
+                If Not LoadCFG() Then doc = OldDoc
 
                 Return RetDoc
             Catch
+                doc = OldDoc
                 Throw
             End Try
         End Function
