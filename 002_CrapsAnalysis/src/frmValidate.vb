@@ -1,5 +1,4 @@
 Imports System
-Imports DNSIreg
 Imports DortaNor
 
 Public Class frmValidate
