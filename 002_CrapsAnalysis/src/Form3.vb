@@ -23,7 +23,7 @@ Public Class Form3
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
-            Dim line As String
+            Dim dataSet As String
             Dim line2 As String
             Dim line3 As String
 
@@ -46,15 +46,15 @@ Public Class Form3
             ' "7|A|3|R|R|2|4|6".
             line3 = txtSetNo.Text & "|" & txtShooter.Text & "|" & line2 & DieResult1 & "|" & DieResult2
             If rbLive.Checked = True Then
-                line = "Live"
+                dataSet = "Live"
             Else
-                line = "Other"
+                dataSet = "Other"
             End If
             Try
                 If Not (tf Is Nothing) Then tf.Close()
                 ' The writer is closed and reopened in append mode on every Add, so earlier rows
                 ' are flushed and a change between Live and Other takes effect on the next roll.
-                tf = New IO.StreamWriter(path & "\" & line & "_Rolls\Rolls.rol", True)
+                tf = New IO.StreamWriter(path & "\" & dataSet & "_Rolls\Rolls.rol", True)
             Catch exc As Exception
                 Throw
             End Try
@@ -70,7 +70,7 @@ Public Class Form3
         End Try
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form3_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             ' tf is Nothing if no roll was added, and the Try absorbs that.
             tf.Close()
