@@ -1187,14 +1187,14 @@ Public Class Form1
         Dim tShooter As String
         Dim fileLine As String
         Dim sTemp() As String
-        Dim holdinS1 As String
-        Dim holdinS0 As String
-        Dim holdinRandD As String
-        Dim holdinThrowI As String
-        Dim holdinThrowO As String
-        Dim holdinFace As String
-        Dim holdinS0T As Integer
-        Dim holdinRandDT As Integer
+        Dim rowShooter As String
+        Dim rowSet As String
+        Dim rowTop1 As String
+        Dim rowTop2 As String
+        Dim rowFront1 As String
+        Dim rowFront2 As String
+        Dim rowDie1 As Integer
+        Dim rowDie2 As Integer
         tDie1 = txtDie1.Text
         tDie2 = txtDie2.Text
         tDie1Top = txtDie1Top.Text
@@ -1230,26 +1230,26 @@ Public Class Form1
                         ' replay there.
                         fileLine = tf.ReadLine
                         sTemp = Split(fileLine, "|")
-                        holdinS0 = sTemp(0)
-                        holdinS1 = sTemp(1)
-                        holdinRandD = sTemp(2)
-                        holdinThrowI = sTemp(3)
-                        holdinThrowO = sTemp(4)
-                        holdinFace = sTemp(5)
-                        holdinS0T = Val(sTemp(6))
-                        holdinRandDT = Val(sTemp(7))
+                        rowSet = sTemp(0)
+                        rowShooter = sTemp(1)
+                        rowTop1 = sTemp(2)
+                        rowTop2 = sTemp(3)
+                        rowFront1 = sTemp(4)
+                        rowFront2 = sTemp(5)
+                        rowDie1 = Val(sTemp(6))
+                        rowDie2 = Val(sTemp(7))
 
                         ' Once curSysPass reaches the limit, the remaining lines are read but not
                         ' replayed.
                         If NumSysPass > curSysPass Then
-                            If tSet.ToUpper = "ALL" Or tSet.ToUpper = holdinS0.ToUpper Then
-                                If tShooter.ToUpper = "ALL" Or tShooter.ToUpper = holdinS1.ToUpper Then  '' if shooter
+                            If tSet.ToUpper = "ALL" Or tSet.ToUpper = rowSet.ToUpper Then
+                                If tShooter.ToUpper = "ALL" Or tShooter.ToUpper = rowShooter.ToUpper Then  '' if shooter
                                     ' And binds tighter than Or here: both boxes "All", or both
                                     ' exact matches. Unlike set and shooter, the dice match is
                                     ' case-sensitive.
-                                    If tDie1Top.ToUpper = "ALL" And tDie2Top.ToUpper = "ALL" Or (tDie1Top = holdinRandD And tDie2Top = holdinThrowI) Then
-                                        If tDie1.ToUpper = "ALL" And tDie2.ToUpper = "ALL" Or (tDie1 = holdinThrowO And tDie2 = holdinFace) Then
-                                            craps(holdinS0T, holdinRandDT)
+                                    If tDie1Top.ToUpper = "ALL" And tDie2Top.ToUpper = "ALL" Or (tDie1Top = rowTop1 And tDie2Top = rowTop2) Then
+                                        If tDie1.ToUpper = "ALL" And tDie2.ToUpper = "ALL" Or (tDie1 = rowFront1 And tDie2 = rowFront2) Then
+                                            craps(rowDie1, rowDie2)
                                             totRolls = totRolls + 1
                                         End If
                                     End If
