@@ -1273,9 +1273,9 @@ Public Class Form1
         txtTotRolls.Text = totRolls
 
         ' Results are shown even when the file could not be opened.
-        btnEnd()
+        ShowResults()
     End Sub
-    Private Sub btnEnd()
+    Private Sub ShowResults()
 
         Try
             txtSeven.Text = Bet(0)
