@@ -324,23 +324,23 @@ Public Class Form1
     ''' all at MinBet times unts.
     ''' </summary>
     Private Sub System2(ByVal LastRoll As Integer, ByVal nonOut As Integer, ByRef setPoint As Integer, ByRef unts As Integer, ByRef OutHit As Integer, ByRef sysPass As Integer, ByRef Betamt() As Integer)
-        Dim x As Integer
-        Dim y As Integer
+        Dim reDuce As Integer
+        Dim reSet As Integer
         Try
-            x = unts / 2
-            If x < 1 Then x = 1
+            reDuce = unts / 2
+            If reDuce < 1 Then reDuce = 1
             If unts = 8 And OutHit > 1 Then
 
-                unts = unts - x
+                unts = unts - reDuce
                 OutHit = 1
             End If
             If nonOut > 2 Then
-                y = unts 'save unit amount
+                reSet = unts 'save unit amount
                 unts = 0
             End If
             If unts < 0 Then unts = 0
             If OutHit > 2 And unts > 1 Then
-                unts = unts - x
+                unts = unts - reDuce
                 If unts < 1 Then unts = 1
                 OutHit = 1
             End If
@@ -373,7 +373,7 @@ Public Class Form1
                 Betamt(17) = 0
                 Betamt(16) = 0
             End If
-            If nonOut > 2 Then unts = y
+            If nonOut > 2 Then unts = reSet
         Catch ex As Exception
 
         End Try
@@ -383,13 +383,13 @@ Public Class Form1
     ''' point is on, odds of the flat bet times MaxOdds are added. The step is capped at 4.
     ''' </summary>
     Private Sub System3(ByVal LastRoll As Integer, ByRef setPoint As Integer, ByRef unts As Integer, ByRef Betamt() As Integer)
-        Dim z As Integer
+        Dim reDuce As Integer
         Try
-            z = unts / 2
-            If z < 1 Then z = 1
+            reDuce = unts / 2
+            If reDuce < 1 Then reDuce = 1
             ' first roll or pointset and not 7 shift to low
             If (setPoint = 0 Or setPoint = 1) AndAlso unts > 1 And LastRoll <> 7 And LastRoll <> 11 Then
-                unts = unts - z
+                unts = unts - reDuce
             End If
             If LastRoll = 7 Then
                 If setPoint > 1 Then
