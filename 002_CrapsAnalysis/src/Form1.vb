@@ -426,7 +426,6 @@ Public Class Form1
                     End If
                 End If
             End If
-            Total = Total
         Catch ex As Exception
 
         End Try
@@ -438,8 +437,6 @@ Public Class Form1
     ''' </summary>
     Private Sub System4(ByVal LastRoll As Integer, ByRef setPoint As Integer, ByRef unts As Integer, ByRef cmHit() As Integer, ByRef Betamt() As Integer)
         Try
-            Total = Total
-            Dim x As Integer = 0
             Dim y As Integer = 0
             Dim numhit As Integer
             Dim kc As Integer
@@ -473,7 +470,6 @@ Public Class Form1
             ' 29..34. y counts the covered numbers.
             For kc = 23 To 28
                 If Betamt(kc) > 0 Then
-                    x = kc - 19
                     ' On 5 or 9, an odd flat bet gets one extra on its odds.
                     If kc = 24 Or kc = 27 Then
                         If Betamt(kc) / 2 <> Int(Betamt(kc) / 2) Then
@@ -520,7 +516,6 @@ Public Class Form1
             zz = sys5(sysPass, unts)
             Dim amt As Integer = 0
             Dim U As Integer
-            Total = Total
             ' Point 1 means the last come-out was decided by 7, 11 or craps. A win for the chosen
             ' side moves to the next row at step 0; a loss steps up.
             If setpoint = 1 Then
@@ -604,7 +599,6 @@ Public Class Form1
     ''' </summary>
     Private Sub System6(ByVal LastRoll As Integer, ByRef setPoint As Integer, ByRef Betamt() As Integer)
         Try
-            Total = Total
             If LastRoll = 7 And setPoint > 1 Then
 
                 BetAmount(13) = 0
