@@ -512,15 +512,15 @@ Public Class Form1
     ''' </summary>
     Private Sub System5(ByVal Lastroll As Integer, ByRef setpoint As Integer, ByRef unts As Integer, ByRef sysPass As Integer, ByRef Betamt() As Integer)
         Try
-            Dim zz As Integer
-            zz = sys5(sysPass, unts)
+            Dim side As Integer
+            side = sys5(sysPass, unts)
             Dim amt As Integer = 0
             Dim U As Integer
             ' Point 1 means the last come-out was decided by 7, 11 or craps. A win for the chosen
             ' side moves to the next row at step 0; a loss steps up.
             If setpoint = 1 Then
                 If Lastroll = 7 Or Lastroll = 11 Then
-                    If zz = 1 Then
+                    If side = 1 Then
                         sysPass = sysPass + 1
                         unts = 0
                         BetAmount(10) = 0
@@ -529,7 +529,7 @@ Public Class Form1
                     End If
                 End If
                 If Lastroll = 2 Or Lastroll = 3 Or Lastroll = 12 Then
-                    If zz = 0 Then
+                    If side = 0 Then
                         sysPass = sysPass + 1
                         unts = 0
                         BetAmount(11) = 0
@@ -540,7 +540,7 @@ Public Class Form1
             Else
                 ' With any other Point, a seven is a loss for Pass and a win for Don't Pass.
                 If Lastroll = 7 Then
-                    If zz = 1 Then
+                    If side = 1 Then
                         unts = unts + 1
                     Else
                         sysPass = sysPass + 1
@@ -563,15 +563,15 @@ Public Class Form1
                 amt = amt + p
             Next
             ' Point 0 means the point was just made, which is a win for Pass.
-            If setpoint = 0 And zz = 1 Then
+            If setpoint = 0 And side = 1 Then
                 sysPass = sysPass + 1
                 BetAmount(10) = 0
                 unts = 0
             End If
             ' The side is re-read after the row and step changes above, while amt keeps the size
             ' from the step before them.
-            zz = sys5(sysPass, unts)
-            If zz = 1 Then
+            side = sys5(sysPass, unts)
+            If side = 1 Then
                 Betamt(10) = MinBet * amt
                 ' BetAmount is the same array that craps passes in as Betamt.
                 BetAmount(11) = 0
@@ -707,10 +707,10 @@ Public Class Form1
             If rbSysCome.Checked Then System4(DieTotal, Point, units, comehit, BetAmount)
             ' System5 works on a zero-based step, and units keeps that step plus one.
             If rbSysPdP.Checked Then
-                Dim zz As Integer
-                zz = units - 1
-                System5(DieTotal, Point, zz, curSysPass, BetAmount)
-                units = zz
+                Dim tableStep As Integer
+                tableStep = units - 1
+                System5(DieTotal, Point, tableStep, curSysPass, BetAmount)
+                units = tableStep
             End If
             If rbSysInPress.Checked Then System6(DieTotal, Point, BetAmount)
             ' The largest amount on the table is measured after the sizing and before the
