@@ -293,13 +293,13 @@ Public Class Form2
         ''By default, it will say its ok to run the current process
         If ps.Length > 1 Then
             ''Determine oldest process and set focus to it
-            Dim iOldest As String = 1
+            Dim iOldest As Integer = 1
             ' Only the first two matching processes are compared. Focus goes to the older one
             ' and this instance quits.
             If ps(0).StartTime < ps(1).StartTime Then
                 iOldest = 0
             End If
-            Dim ptr As System.IntPtr = ps(CInt(iOldest)).MainWindowHandle
+            Dim ptr As System.IntPtr = ps(iOldest).MainWindowHandle
             SetForegroundWindow(ptr)
             Application.Exit()
             Return
