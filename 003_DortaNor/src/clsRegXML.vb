@@ -87,11 +87,7 @@ Public Class clsRegXML
             End If
         End Function
         Private Sub parseNode(ByVal parent As System.Xml.XmlNode)
-            Dim s As String
             Dim i As Integer
-
-            s = parent.Name
-
 
             ' The walk stops at an empty element or one whose first child is text, even if path
             ' segments remain. "A|B|C" returns B when B holds text.
