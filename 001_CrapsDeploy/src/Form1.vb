@@ -66,7 +66,7 @@ Public Class Form1
 
     End Sub
 
-    Private Function RegisterComponents()
+    Private Sub RegisterComponents()
         Try
             Dim strFileName As String
             Dim strCommand As String
@@ -89,7 +89,7 @@ Public Class Form1
             strError = "Error 3: "
             Throw
         End Try
-    End Function
+    End Sub
 
     Private Function GetRegValue(ByVal strKey As String, ByVal strValue As String) As String
         Try
